@@ -1129,6 +1129,14 @@ End Class
 Public Class Color
 End Class
 
+<System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "4.7.2102.0"),  _
+ System.SerializableAttribute(),  _
+ System.Diagnostics.DebuggerStepThroughAttribute(),  _
+ System.ComponentModel.DesignerCategoryAttribute("code"),  _
+ System.Xml.Serialization.XmlTypeAttribute([Namespace]:="smdApi.fenvonix.net.ServerMobileDevice")>  _
+Public Class StatusItem
+End Class
+
 ''' <summary>
 ''' Holds the word lists and two flags of a full-text filter. Either array may be Nothing, and
 ''' the serializer then writes no element for it. Received XML without the element leaves the
@@ -1685,4 +1693,36 @@ Public Enum EnumTransmission
     Manual
     
     SemiAutomatic
+End Enum
+
+<System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "4.7.2102.0"),  _
+ System.SerializableAttribute(),  _
+ System.Xml.Serialization.XmlTypeAttribute([Namespace]:="smdApi.fenvonix.net.ServerMobileDevice")>  _
+Public Enum EnumTypeOfVehicle
+    
+    Any
+End Enum
+
+<System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "4.7.2102.0"),  _
+ System.SerializableAttribute(),  _
+ System.Xml.Serialization.XmlTypeAttribute([Namespace]:="smdApi.fenvonix.net.ServerMobileDevice")>  _
+Public Enum EnumUmweltplakette
+    
+    Any
+End Enum
+
+<System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "4.7.2102.0"),  _
+ System.SerializableAttribute(),  _
+ System.Xml.Serialization.XmlTypeAttribute([Namespace]:="smdApi.fenvonix.net.ServerMobileDevice")>  _
+Public Enum EnumVehicleMainType
+    
+    Any
+End Enum
+
+<System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "4.7.2102.0"),  _
+ System.SerializableAttribute(),  _
+ System.Xml.Serialization.XmlTypeAttribute([Namespace]:="smdApi.fenvonix.net.ServerMobileDevice")>  _
+Public Enum TelefonType
+    
+    Any
 End Enum

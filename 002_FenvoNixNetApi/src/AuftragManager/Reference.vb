@@ -690,4 +690,16 @@ Namespace AuftragManager
             End Get
         End Property
     End Class
+    
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.6.1586.0")>  _
+    Public Delegate Sub LetzteOffeneCompletedEventHandler(ByVal sender As Object, ByVal e As LetzteOffeneCompletedEventArgs)
+    
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.6.1586.0")>  _
+    Public Delegate Sub AlleRechnungenCompletedEventHandler(ByVal sender As Object, ByVal e As AlleRechnungenCompletedEventArgs)
+    
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.6.1586.0")>  _
+    Public Delegate Sub AuftragAusgedrucktCompletedEventHandler(ByVal sender As Object, ByVal e As System.ComponentModel.AsyncCompletedEventArgs)
+    
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.6.1586.0")>  _
+    Public Delegate Sub GetInvoiceTemplateCompletedEventHandler(ByVal sender As Object, ByVal e As GetInvoiceTemplateCompletedEventArgs)
 End Namespace

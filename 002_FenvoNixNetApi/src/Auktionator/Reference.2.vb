@@ -164,6 +164,18 @@ Namespace Auktionator
         End Property
     End Class
     
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "4.8.9032.0"),  _
+     System.SerializableAttribute(),  _
+     System.Xml.Serialization.XmlTypeAttribute([Namespace]:="http://tempuri.org/")>  _
+    Public Enum EnumPunkteKontoEintragType
+        
+        Unknown
+        
+        Gutschrift
+        
+        Kauf
+    End Enum
+    
     '''<remarks/>
     <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.8.9032.0"),  _
      System.Diagnostics.DebuggerStepThroughAttribute(),  _
@@ -367,4 +379,28 @@ Namespace Auktionator
             End Get
         End Property
     End Class
+    
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.8.9032.0")>  _
+    Public Delegate Sub SofortKaufCompletedEventHandler(ByVal sender As Object, ByVal e As SofortKaufCompletedEventArgs)
+    
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.8.9032.0")>  _
+    Public Delegate Sub GebotCompletedEventHandler(ByVal sender As Object, ByVal e As GebotCompletedEventArgs)
+    
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.8.9032.0")>  _
+    Public Delegate Sub KaufNachAblaufCompletedEventHandler(ByVal sender As Object, ByVal e As KaufNachAblaufCompletedEventArgs)
+    
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.8.9032.0")>  _
+    Public Delegate Sub AuktionStatusCompletedEventHandler(ByVal sender As Object, ByVal e As AuktionStatusCompletedEventArgs)
+    
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.8.9032.0")>  _
+    Public Delegate Sub UserStatusCompletedEventHandler(ByVal sender As Object, ByVal e As UserStatusCompletedEventArgs)
+    
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.8.9032.0")>  _
+    Public Delegate Sub PunkteKontoVerlaufCompletedEventHandler(ByVal sender As Object, ByVal e As PunkteKontoVerlaufCompletedEventArgs)
+    
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.8.9032.0")>  _
+    Public Delegate Sub ExklusivKaufNachKaufCompletedEventHandler(ByVal sender As Object, ByVal e As ExklusivKaufNachKaufCompletedEventArgs)
+    
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.8.9032.0")>  _
+    Public Delegate Sub DG_UsersCompletedEventHandler(ByVal sender As Object, ByVal e As DG_UsersCompletedEventArgs)
 End Namespace

@@ -469,4 +469,28 @@ Public Class AuktionatorAntwort
     End Property
 End Class
 
+<System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "4.8.9032.0"),  _
+ System.SerializableAttribute(),  _
+ System.Xml.Serialization.XmlTypeAttribute([Namespace]:="http://tempuri.org/")>  _
+Public Enum EnumAuktionStatus
+    
+    Unknown
+    
+    Aktiv
+    
+    Beendet
+End Enum
+
+<System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "4.8.9032.0"),  _
+ System.SerializableAttribute(),  _
+ System.Xml.Serialization.XmlTypeAttribute([Namespace]:="http://tempuri.org/")>  _
+Public Enum EnumResponse
+    
+    Unknown
+    
+    OK
+    
+    Abgelehnt
+End Enum
+
 End Namespace

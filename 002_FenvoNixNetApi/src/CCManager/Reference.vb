@@ -183,4 +183,7 @@ Namespace CCManager
             End Get
         End Property
     End Class
+    
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.7.2046.0")>  _
+    Public Delegate Sub GetCarsCompletedEventHandler(ByVal sender As Object, ByVal e As GetCarsCompletedEventArgs)
 End Namespace

@@ -151,4 +151,7 @@ Namespace ClientInfo
             End Get
         End Property
     End Class
+    
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.8.3752.0")>  _
+    Public Delegate Sub ClientMinimalVersionCompletedEventHandler(ByVal sender As Object, ByVal e As ClientMinimalVersionCompletedEventArgs)
 End Namespace

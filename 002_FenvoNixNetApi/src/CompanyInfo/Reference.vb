@@ -448,4 +448,10 @@ Namespace CompanyInfo
             End Get
         End Property
     End Class
+    
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.6.1586.0")>  _
+    Public Delegate Sub InfoCompletedEventHandler(ByVal sender As Object, ByVal e As InfoCompletedEventArgs)
+    
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.6.1586.0")>  _
+    Public Delegate Sub BankDataCompletedEventHandler(ByVal sender As Object, ByVal e As BankDataCompletedEventArgs)
 End Namespace

@@ -411,6 +411,28 @@ Namespace OrderManager
         End Property
     End Class
     
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "4.8.4161.0"),  _
+     System.SerializableAttribute(),  _
+     System.Xml.Serialization.XmlTypeAttribute([Namespace]:="http://tempuri.org/")>  _
+    Public Enum EnumCustomerType
+        
+        Unknown
+        
+        Privat
+        
+        Gewerblich
+    End Enum
+    
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "4.8.4161.0"),  _
+     System.SerializableAttribute(),  _
+     System.Xml.Serialization.XmlTypeAttribute([Namespace]:="http://tempuri.org/")>  _
+    Public Enum EnumOrderState
+        
+        Unknown
+        
+        Ordered
+    End Enum
+    
     ''' <summary>
     ''' Holds the raw results array of a finished asynchronous call. Element 0 is the operation's
     ''' return value.
@@ -634,4 +656,31 @@ Namespace OrderManager
             End Get
         End Property
     End Class
+    
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.8.4161.0")>  _
+    Public Delegate Sub OrderOnlineAktiveCompletedEventHandler(ByVal sender As Object, ByVal e As OrderOnlineAktiveCompletedEventArgs)
+    
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.8.4161.0")>  _
+    Public Delegate Sub OrderNewCustomerCompletedEventHandler(ByVal sender As Object, ByVal e As OrderNewCustomerCompletedEventArgs)
+    
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.8.4161.0")>  _
+    Public Delegate Sub GetCustomerTypeCompletedEventHandler(ByVal sender As Object, ByVal e As GetCustomerTypeCompletedEventArgs)
+    
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.8.4161.0")>  _
+    Public Delegate Sub GetOrderItemsCompletedEventHandler(ByVal sender As Object, ByVal e As GetOrderItemsCompletedEventArgs)
+    
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.8.4161.0")>  _
+    Public Delegate Sub GetOrderStateCompletedEventHandler(ByVal sender As Object, ByVal e As GetOrderStateCompletedEventArgs)
+    
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.8.4161.0")>  _
+    Public Delegate Sub GetReOrderStateCompletedEventHandler(ByVal sender As Object, ByVal e As GetReOrderStateCompletedEventArgs)
+    
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.8.4161.0")>  _
+    Public Delegate Sub GetLastOrderCompletedEventHandler(ByVal sender As Object, ByVal e As GetLastOrderCompletedEventArgs)
+    
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.8.4161.0")>  _
+    Public Delegate Sub FirstDateOfTestCompletedEventHandler(ByVal sender As Object, ByVal e As FirstDateOfTestCompletedEventArgs)
+    
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.8.4161.0")>  _
+    Public Delegate Sub ReOrderCompletedEventHandler(ByVal sender As Object, ByVal e As ReOrderCompletedEventArgs)
 End Namespace

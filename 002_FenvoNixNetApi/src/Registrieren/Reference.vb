@@ -316,4 +316,10 @@ Namespace Registrieren
             End Get
         End Property
     End Class
+    
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.7.3056.0")>  _
+    Public Delegate Sub RegistriereCompletedEventHandler(ByVal sender As Object, ByVal e As System.ComponentModel.AsyncCompletedEventArgs)
+    
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.7.3056.0")>  _
+    Public Delegate Sub CreateDemoAccountCompletedEventHandler(ByVal sender As Object, ByVal e As CreateDemoAccountCompletedEventArgs)
 End Namespace
