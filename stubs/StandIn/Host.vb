@@ -29,6 +29,9 @@ Public Class Host
         Add(GetType(FenvoNix.Net.Api.ErrorReportManager.ErrorReportManager), New ErrorReportManager())
         Add(GetType(FenvoNix.Net.Api.SettingsReport.SettingsReport), New SettingsReport(Store))
         Add(GetType(FenvoNix.Net.Api.Registrieren.Registrieren), New Registrieren(Store))
+        Add(GetType(FenvoNix.Net.Api.OrderManager.OrderManager), New OrderManager(Store))
+        Add(GetType(FenvoNix.Net.Api.AuftragManager.AuftragManager), New AuftragManager(Store))
+        Add(GetType(FenvoNix.Net.Api.Auktionator.Auktionator), New Auktionator(Store))
         listener.Prefixes.Add("http://localhost:" & port & "/")
     End Sub
 

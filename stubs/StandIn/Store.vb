@@ -1,8 +1,10 @@
-' Part of the stand-in for the FenvoNix back end (not the real service): the accounts and the
-' starting data under data/, kept in memory.
+' Part of the stand-in for the FenvoNix back end (not the real service): the accounts, orders and
+' registrations the services share, kept in memory, and the starting data under data/.
 Imports System.IO
 Imports System.Web.Services.Protocols
 Imports System.Xml.Serialization
+Imports FenvoNix.Net.Api.OrderManager
+Imports FenvoNix.Net.Api.Registrieren
 
 Public Class Account
     Public Name As String
@@ -11,10 +13,25 @@ Public Class Account
     Public Created As Date
 End Class
 
+Public Class Order
+    Public Account As String
+    Public Data As OrderNewCustomerItem
+    Public Item As OrderItem
+    Public Datum As Date
+    Public ReOrder As Boolean
+    Public Printed As Boolean
+End Class
+
 Public Class Store
 
     Public ReadOnly DataDir As String
     Public ReadOnly Accounts As New Dictionary(Of String, Account)()
+
+    ''' <summary>The address data given to Registriere, by Email.</summary>
+    Public ReadOnly Registrations As New Dictionary(Of String, UserItem)()
+
+    ''' <summary>All orders, oldest first. Nothing is ever paid here.</summary>
+    Public ReadOnly Orders As New List(Of Order)()
 
     Public Sub New(dataDir As String)
         Me.DataDir = dataDir

@@ -6,9 +6,6 @@ Public Class Registrieren
 
     Private ReadOnly store As Store
 
-    ''' <summary>The registered address data, by Email.</summary>
-    Public ReadOnly Users As New Dictionary(Of String, UserItem)()
-
     Public Sub New(store As Store)
         Me.store = store
     End Sub
@@ -21,6 +18,6 @@ Public Class Registrieren
 
     Public Sub Registriere(user As UserItem, hash As String)
         If user Is Nothing OrElse String.IsNullOrEmpty(user.Email) Then Throw Store.Refusal("Email is empty")
-        Users(user.Email) = user
+        store.Registrations(user.Email) = user
     End Sub
 End Class
