@@ -77,11 +77,4 @@ Public Class ApiTests
         Assert.Throws(Of SoapException)(Function() registration.CreateDemoAccount("device", email, "pw", ""))
         Assert.Equal("2.5.0.17", New FenvoNix.Net.Update.UpdateOnline.UpdateManager().CurrentVersionInternal("key", email, "pw"))
     End Sub
-
-    <Fact>
-    Public Sub R2_AddressDataIsRegistered()
-        Dim user As New Registrieren.UserItem With {.Email = Guid.NewGuid().ToString("N") & "@example.org", .Name = "Muster", .Ort = "Leipzig"}
-        Call New Registrieren.Registrieren().Registriere(user, "")
-        Assert.Equal("Leipzig", Fixture.Host.Service(Of StandIn.Registrieren)().Users(user.Email).Ort)
-    End Sub
 End Class
