@@ -73,19 +73,10 @@ Public Class Host
     End Sub
 
     Private Sub Answer(context As HttpListenerContext)
-        Dim entry As KeyValuePair(Of Type, Object) = Nothing
-        Dim action = If(context.Request.Headers("SOAPAction"), "").Trim(""""c)
-        If Not services.TryGetValue(context.Request.Url.AbsolutePath, entry) Then
-            context.Response.StatusCode = 404
-            context.Response.Close()
-            Return
-        End If
-        Dim method = entry.Key.GetMethods().FirstOrDefault(
+        Dim entry = services(context.Request.Url.AbsolutePath)
+        Dim action = context.Request.Headers("SOAPAction").Trim(""""c)
+        Dim method = entry.Key.GetMethods().First(
             Function(m) m.GetCustomAttribute(Of SoapDocumentMethodAttribute)()?.Action = action)
-        If method Is Nothing Then
-            Reply(context, Nothing, Nothing, New SoapException("Unknown SOAPAction " & action, SoapException.ClientFaultCode))
-            Return
-        End If
         Dim pair = SerializersOf(method)
         Dim request As New XmlDocument()
         request.Load(context.Request.InputStream)

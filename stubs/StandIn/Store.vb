@@ -7,7 +7,6 @@ Imports FenvoNix.Net.Api.OrderManager
 Imports FenvoNix.Net.Api.Registrieren
 
 Public Class Account
-    Public Name As String
     Public Password As String
     Public Number As Integer
     Public Created As Date
@@ -38,7 +37,7 @@ Public Class Store
     End Sub
 
     Public Function AddAccount(name As String, password As String) As Account
-        Dim account As New Account With {.Name = name, .Password = password, .Number = Accounts.Count + 1, .Created = Date.Now}
+        Dim account As New Account With {.Password = password, .Number = Accounts.Count + 1, .Created = Date.Now}
         Accounts.Add(name, account)
         Return account
     End Function
